@@ -1,7 +1,7 @@
 Public Class Form1
     Private Sub Button1_Click(sender As Object, e As EventArgs) Handles Button1.Click
         Dim Client As New Net.WebClient With {.Encoding = System.Text.Encoding.UTF8}
-        Dim Answer = Client.DownloadString(My.Settings.Web_API_URL & "name?id=" & Original_Web_API & "&name=" & Web.HttpUtility.UrlEncode(TextBox1.Text) & "&type=02")
+        Dim Answer = Client.DownloadString(My.Settings.Web_API_URL & "name?id=" & Application_ID & "&name=" & Web.HttpUtility.UrlEncode(TextBox1.Text) & "&type=02")
         DataGridView1.Rows.Clear()
         DataGridView1.ColumnCount = 30
         Header_ReName(DataGridView1)

@@ -1,6 +1,6 @@
 Imports System.Web
 Module Module1
-    Public Original_Web_API As String = "YOUR_APPLICATION_ID"
+    Public Application_ID As String = "YOUR_APPLICATION_ID"
     ''' <summary>
     ''' Read once from the application settings when the module is first used, so later changes to
     ''' the setting are not seen until restart.
