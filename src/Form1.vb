@@ -12,7 +12,7 @@ Public Class Form1
                 Fields(2) = SyoriKubun(Fields(2))
                 Fields(8) = HoujinSyubetsu(Fields(8))
                 Fields(19) = Toukikiroku(Fields(19))
-                Fields(23) = SaishinRIreki(Fields(23))
+                Fields(23) = SaishinRireki(Fields(23))
                 DataGridView1.Rows.Add(Fields)
             End While
         End Using

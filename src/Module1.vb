@@ -89,7 +89,7 @@ Module Module1
     ''' <summary>
     ''' Unlike the other lookups, this one never returns an empty string.
     ''' </summary>
-    Public Function SaishinRIreki(Number As String)
+    Public Function SaishinRireki(Number As String)
         Select Case Number
             Case "0"
                 Return "過去情報"

@@ -4,8 +4,8 @@ Public Class Module1Tests
         Assert.Equal("新規", SyoriKubun("01"))
         Assert.Equal("株式会社", HoujinSyubetsu("301"))
         Assert.Equal("合併による解散等", Toukikiroku("11"))
-        Assert.Equal("過去情報", SaishinRIreki("0"))
-        Assert.Equal("最新情報", SaishinRIreki("1"))
+        Assert.Equal("過去情報", SaishinRireki("0"))
+        Assert.Equal("最新情報", SaishinRireki("1"))
     End Sub
 
     <Fact>
@@ -13,8 +13,8 @@ Public Class Module1Tests
         Assert.Equal("", SyoriKubun("1"))
         Assert.Equal("", HoujinSyubetsu("999"))
         Assert.Equal("", Toukikiroku(Nothing))
-        Assert.Equal("最新履歴取得不可", SaishinRIreki("01"))
-        Assert.Equal("最新履歴取得不可", SaishinRIreki(Nothing))
+        Assert.Equal("最新履歴取得不可", SaishinRireki("01"))
+        Assert.Equal("最新履歴取得不可", SaishinRireki(Nothing))
     End Sub
 
     <Fact>
